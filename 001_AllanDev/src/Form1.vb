@@ -281,6 +281,7 @@ Public Class Form1
                 Samples = New SamplesLists(NumStates, StateWidth, False)
             Else                                    'Clear old samples
                 Samples.Clear()
+                Samples.IsRandomWalk = False            'File values are stored as read
             End If
 
             Dim outFname As String = ""
