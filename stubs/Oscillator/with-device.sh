@@ -2,7 +2,7 @@
 # Stand-in for an FE5650A on serial port COM<n>: builds the oscillator stand-in and the preload
 # library beside this file, links COM<n> in the working directory to a pseudo-terminal that
 # socat joins to the stand-in, runs the given command with the library preloaded, and then
-# ends what it started.
+# ends what it started. DEVICE_DIR tells the command the folder that holds the link.
 # Usage: with-device.sh N COMMAND [ARG...]
 set -eu
 here=$(cd "$(dirname "$0")" && pwd)
@@ -16,4 +16,4 @@ trap 'exec 3>&-; kill $socat_pid 2>/dev/null; rm -f "$port"' EXIT
 for _ in $(seq 50); do [ -e "$port" ] && break; sleep 0.1; done
 # Holding the line open keeps socat alive while the program disconnects and connects again.
 exec 3<>"$port"
-LD_PRELOAD="$here/bin/modemlines.so" "$@"
+DEVICE_DIR="$PWD" LD_PRELOAD="$here/bin/modemlines.so" "$@"
