@@ -47,15 +47,45 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Axis
-        Public Property IsLogarithmic As Boolean
-        Public Property IsStartedFromZero As Boolean = True
+        Private ReadOnly _area As ChartArea
+        Private _isLogarithmic As Boolean
+        Private _isStartedFromZero As Boolean = True
         Public ReadOnly Property LabelStyle As New LabelStyle
+
+        Friend Sub New(area As ChartArea)
+            _area = area
+        End Sub
+
+        Public Property IsLogarithmic As Boolean
+            Get
+                Return _isLogarithmic
+            End Get
+            Set(value As Boolean)
+                _isLogarithmic = value
+                _area.Owner?.Invalidate()
+            End Set
+        End Property
+
+        Public Property IsStartedFromZero As Boolean
+            Get
+                Return _isStartedFromZero
+            End Get
+            Set(value As Boolean)
+                _isStartedFromZero = value
+                _area.Owner?.Invalidate()
+            End Set
+        End Property
     End Class
 
     Public Class ChartArea
         Inherits NamedElement
-        Public ReadOnly Property AxisX As New Axis
-        Public ReadOnly Property AxisY As New Axis
+        Public ReadOnly Property AxisX As Axis
+        Public ReadOnly Property AxisY As Axis
+
+        Public Sub New()
+            AxisX = New Axis(Me)
+            AxisY = New Axis(Me)
+        End Sub
     End Class
 
     Public Class Legend
