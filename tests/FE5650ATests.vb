@@ -45,20 +45,22 @@ Public Class FE5650ATests
     Public Sub SaveWritesParametersAndGetReadsThemBack()
         Dim file = Path.GetTempFileName()
         Try
-            Form.Tbx_DefFreq.Text = "5000000.000"
-            Form.TBx_DefFcode.Text = "197856C0"
-            Form.TBx_R.Text = "50255000.5"
+            Dim boxes = {Form.Tbx_DefFreq, Form.TBx_DefFcode, Form.TBx_R}
+            Dim values = {"5000000.000", "197856C0", "50255000.5"}
+            For i = 0 To 2
+                boxes(i).Text = values(i)
+            Next
             Using New Dialogs(file)
                 Form.BtnSave.PerformClick()
             End Using
-            Assert.Equal({"5000000.000", "197856C0", "50255000.5"}, IO.File.ReadAllLines(file))
-            Form.Tbx_DefFreq.Text = ""
-            Form.TBx_DefFcode.Text = ""
-            Form.TBx_R.Text = ""
+            Assert.Equal(values, IO.File.ReadAllLines(file))
+            For Each box In boxes
+                box.Text = ""
+            Next
             Using New Dialogs(file)
                 Form.BtnGet.PerformClick()
             End Using
-            Assert.Equal({"5000000.000", "197856C0", "50255000.5"}, {Form.Tbx_DefFreq.Text, Form.TBx_DefFcode.Text, Form.TBx_R.Text})
+            Assert.Equal(values, boxes.Select(Function(b) b.Text))
         Finally
             IO.File.Delete(file)
         End Try

@@ -8,7 +8,7 @@ set -eu
 here=$(cd "$(dirname "$0")" && pwd)
 port=COM$1
 shift
-dotnet build -nologo -v q "$here/Oscillator.vbproj" -o "$here/bin" >&2
+dotnet build -nologo -v q -clp:NoSummary "$here/Oscillator.vbproj" -o "$here/bin" >&2
 gcc -shared -fPIC -o "$here/bin/modemlines.so" "$here/modemlines.c" -ldl
 socat PTY,link="$port",raw,echo=0 EXEC:"mono $here/bin/Oscillator.exe" &
 socat_pid=$!
