@@ -46,7 +46,7 @@ Friend Class Dialogs
         Else
             Dim text = dlg.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Shown.Add(dlg.Text & ": " & CStr(text?.GetValue(dlg)))
-                all.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+            all.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
         End If
     End Sub
 
