@@ -144,5 +144,9 @@ Public Class FE5650ASerialTests
         Form.NUD0.Value = 1
         Assert.Contains("F=22F0AD81 OK", Form.TBx_RcvdData.Text)
         Assert.Contains("F=22F0AD81", Send("S"))
+        ' AutoSend sends a code below 0x10000000 without leading zeros.
+        Form.NUD7.Value = 0
+        Assert.Contains("F=02F0AD81 OK", Form.TBx_RcvdData.Text)
+        Assert.Contains("F=02F0AD81", Send("S"))
     End Sub
 End Class

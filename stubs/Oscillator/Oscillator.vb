@@ -1,6 +1,6 @@
 ' Stand-in for an FE5650A rubidium oscillator on a serial line, for FE5650A's tests and tries.
 ' It reads commands ending in a carriage return on standard input and answers each with one line
-' of ASCII on standard output: F=hhhhhhhh sets the frequency code (eight hex digits), R=value sets
+' of ASCII on standard output: F=hhhhhhhh sets the frequency code (one to eight hex digits), R=value sets
 ' the reference, E enters (stores) both, S answers the status with R and F; anything else is an
 ' error reply. with-device.sh puts it behind a pseudo-terminal named COM<n>.
 Module Oscillator
@@ -16,7 +16,7 @@ Module Oscillator
             Stored = "R=" & Ref.ToString(Globalization.CultureInfo.InvariantCulture) & " F=" & Fcode.ToString("X8")
             Return "E OK " & Stored
         End If
-        If cmd.StartsWith("F=") AndAlso cmd.Length = 10 AndAlso
+        If cmd.StartsWith("F=") AndAlso cmd.Length <= 10 AndAlso
             UInteger.TryParse(cmd.Substring(2), Globalization.NumberStyles.AllowHexSpecifier, Nothing, code) Then
             Fcode = code
             Return "F=" & Fcode.ToString("X8") & " OK"
