@@ -93,6 +93,14 @@ Public Class AllanDevTests
         Form.btnAVAR.PerformClick()
         Assert.Equal(500, Points(Form.Chart2, "Series1").Length)
         Assert.Equal(CalcAVAR(Form.Samples, 500), Points(Form.Chart2, "Series1").Last().Y)
+        ' One discrete state gives constant samples, so the first variance is already zero.
+        Form.tbxNumDisSts.Text = "1"
+        Generate(64, discrete:=True)
+        Using dialogs As New Dialogs()
+            Form.btnAVAR.PerformClick()
+            Assert.Contains("NOTE: zero found", Assert.Single(dialogs.Shown))
+        End Using
+        Assert.Equal(Enumerable.Repeat(0.0, 32), Points(Form.Chart2, "Series1").Select(Function(p) p.Y))
     End Sub
 
     <Fact>
@@ -139,6 +147,19 @@ Public Class AllanDevTests
         Dim bins = samples.Histogram()
         Assert.Equal({-0.15F, -0.05F, 0.05F, 0.15F}, bins.Select(Function(p) p.X))
         Assert.Equal({2.0F, 0.0F, 3.0F, 0.0F}, bins.Select(Function(p) p.Y))
+        ' A width given to the call sets both the centres and the edges.
+        bins = samples.Histogram(4, 1.0)
+        Assert.Equal({-1.5F, -0.5F, 0.5F, 1.5F}, bins.Select(Function(p) p.X))
+        Assert.Equal({0.0F, 2.0F, 4.0F, 0.0F}, bins.Select(Function(p) p.Y))
+    End Sub
+
+    <Fact>
+    Public Sub SeedOnlyGeneratorDrawsDiscreteNormalStates()
+        Dim generator As New RandomNumGenerator(7)
+        Dim draw = Threading.Tasks.Task.Run(Function() generator.NextNormalDiscrete())
+        Assert.True(draw.Wait(5000))
+        ' The default 10 states of width 1.
+        Assert.Contains(draw.Result, Enumerable.Range(0, 10).Select(Function(i) i - 4.5))
     End Sub
 
     <Fact>

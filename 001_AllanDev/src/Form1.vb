@@ -220,8 +220,9 @@ Public Class Form1
         Chart2.Series("Series2").Points.Clear()                         'Line data
         For n As Integer = 0 To AVAR.Length - 1
             ' A zero would break the logarithmic axes set below, so it is replaced by the entry
-            ' before it. AVAR is changed in place, and the message shows once per call.
-            If AVAR(n) = 0 Then
+            ' before it. A zero first entry has none before it and stays. AVAR is changed in place,
+            ' and the message shows once per call.
+            If AVAR(n) = 0 And n > 0 Then
                 AVAR(n) = AVAR(n - 1)
                 If flag1 = True Then MsgBox("NOTE: zero found, so previous nonzero substituted")
                 flag1 = False
@@ -232,7 +233,7 @@ Public Class Form1
             Application.DoEvents()
         Next
         ' Log scaling and a non-zero start are set only after the points exist. Each point then
-        ' has interval n+1 of 1 or more, and a value that is not zero.
+        ' has interval n+1 of 1 or more, and a value that is not zero unless the first one was.
         Chart2.ChartAreas("ChartArea1").AxisY.IsStartedFromZero = False
         Chart2.ChartAreas("ChartArea1").AxisX.IsLogarithmic = True   'ASSUME 
         Chart2.ChartAreas("ChartArea1").AxisY.IsLogarithmic = True   'ASSUME 
@@ -273,16 +274,10 @@ Public Class Form1
 
     Private Sub MnuFopenSamp_Click(sender As Object, e As EventArgs) Handles mnuFopenSamp.Click
         'FILE, OPEN SAMPLE ARRAY FROM FILE
-        Dim StreamReader01 As StreamReader
+        Dim StreamReader01 As StreamReader = Nothing
 
         Try
             GetRandomParms()                        'get random parms
-            If Samples Is Nothing Then              'Make new samplelist
-                Samples = New SamplesLists(NumStates, StateWidth, False)
-            Else                                    'Clear old samples
-                Samples.Clear()
-                Samples.IsRandomWalk = False            'File values are stored as read
-            End If
 
             Dim outFname As String = ""
             sfd01.DefaultExt = "txt"                    'Sets DEFAULT
@@ -291,6 +286,12 @@ Public Class Form1
             If ofd01.ShowDialog = Windows.Forms.DialogResult.OK Then
                 outFname = ofd01.FileName               'Complete path name
                 If outFname = "" Then Exit Sub
+                If Samples Is Nothing Then          'Make new samplelist
+                    Samples = New SamplesLists(NumStates, StateWidth, False)
+                Else                                'Clear old samples
+                    Samples.Clear()
+                    Samples.IsRandomWalk = False        'File values are stored as read
+                End If
                 StreamReader01 = New StreamReader(outFname)
 
                 While StreamReader01.EndOfStream = False
@@ -311,6 +312,7 @@ Public Class Form1
 
             End If
         Catch ex As Exception
+            If StreamReader01 IsNot Nothing Then StreamReader01.Close()
             MsgBox(ex.ToString, vbOKOnly, "Error")
         End Try
     End Sub

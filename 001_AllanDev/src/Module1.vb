@@ -158,7 +158,7 @@ Module Module1
             For i = 0 To numBins - 1
                 ' Centers are spaced one width apart and symmetric about 0. For 4 bins of width
                 ' 0.1 they are -0.15, -0.05, 0.05, 0.15.
-                DBins(i) = _widthState * (2 * i - numBins + 1) / 2.0
+                DBins(i) = widthBins * (2 * i - numBins + 1) / 2.0
                 tL(i) = DBins(i) - HBin
                 tR(i) = DBins(i) + HBin
             Next
@@ -199,9 +199,11 @@ Module Module1
         Dim MIDPNT(_numStates - 1) As Double     ' values of NumStates and StateWidth  aren't changed neither during runtime nor random walk.
         Friend Sub New()
             MyBase.New()
+            Me.ReduceWorkLoadVariables()
         End Sub
         Friend Sub New(seed As Integer)
             MyBase.New(seed)
+            Me.ReduceWorkLoadVariables()
         End Sub
         Public Sub New(seed As Integer, StdDev As Double, Optional numDiscreteStates As Integer = 21, Optional ByVal StateWidth As Double = 0.1)
             MyBase.New(seed)
