@@ -144,7 +144,7 @@ Public Class FE5650ASerialTests
         Form.NUD0.Value = 1
         Assert.Contains("F=22F0AD81 OK", Form.TBx_RcvdData.Text)
         Assert.Contains("F=22F0AD81", Send("S"))
-        ' AutoSend sends a code below 0x10000000 without leading zeros.
+        ' AutoSend sends a code below 0x10000000 with its leading zero.
         Form.NUD7.Value = 0
         Assert.Contains("F=02F0AD81 OK", Form.TBx_RcvdData.Text)
         Assert.Contains("F=02F0AD81", Send("S"))

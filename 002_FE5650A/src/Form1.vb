@@ -41,7 +41,7 @@ Public Class Form1
         Select Case My.Computer.Ports.SerialPortNames.Count
             Case Is > 1
                 For Each Str As String In My.Computer.Ports.SerialPortNames
-                    TBx_RcvdData.Text = Str & vbLf & ChrW(13)
+                    TBx_RcvdData.Text &= Str & vbLf & ChrW(13)
                 Next
             Case Is = 1
                 Dim s As String = My.Computer.Ports.SerialPortNames.Item(0)
@@ -149,7 +149,7 @@ Public Class Form1
         ' Clear recieved data textbox if autoclear is enabled
         If CBxAutoClear.Checked Then TBx_RcvdData.Text = ""
         ' Write response as text to textbox
-        TBx_RcvdData.Text &= System.Text.Encoding.ASCII.GetString(curMtx.buf)
+        TBx_RcvdData.Text &= System.Text.Encoding.ASCII.GetString(curMtx.buf, 0, curMtx.len)
         TBx_RcvdData.Text &= vbCrLf
         ' Write response returned to textbox
         For index As Integer = 0 To curMtx.len - 1
@@ -273,7 +273,7 @@ Public Class Form1
             TBx_Fset.Text = Math.Round(FnFout(FcodeDec, Ref), 3).ToString("#.000")
             If CBx_AutoSend.Checked Then
                 ' Generate hexadecimal representation of Fcode
-                Dim FcodeHex As String = Hex(FcodeDec)
+                Dim FcodeHex As String = Hex(FcodeDec).PadLeft(8, "0"c)
                 ' Generate the text of the frequency set command to be sent to FE5650A
                 Dim cmdSend As String = "F=" & FcodeHex & ChrW(13)
                 ' Send command, read reply, and write to recieved data textbox

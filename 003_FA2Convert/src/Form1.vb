@@ -22,6 +22,7 @@ Public Class Form1
     End Sub
 
     Private Sub BtnSel_Click(sender As Object, e As EventArgs) Handles BtnSel.Click
+        Dim orgSR As IO.StreamReader = Nothing
         Try
             If OFD.ShowDialog() = DialogResult.OK Then
 
@@ -36,7 +37,7 @@ Public Class Form1
                 Dim Rpt As New Text.StringBuilder(1200)
                 Dim FilnamS As String = OFD.FileName
                 tbxFileName.Text = FilnamS
-                Dim orgSR As IO.StreamReader = My.Computer.FileSystem.OpenTextFileReader(FilnamS)
+                orgSR = My.Computer.FileSystem.OpenTextFileReader(FilnamS)
                 tbxContent.Text = ""
                 While Not orgSR.EndOfStream
                     tmpstr = orgSR.ReadLine()
@@ -63,6 +64,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
+            If orgSR IsNot Nothing Then orgSR.Close()
             MessageBox.Show(ex.ToString, ErrorToString(), MessageBoxButtons.OK)
         End Try
 
