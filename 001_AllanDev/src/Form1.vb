@@ -214,7 +214,7 @@ Public Class Form1
     End Sub
 
     Private Sub PlotAllan(ByRef AVAR() As Double, FlagPlotDev As Boolean, FlagPlotVar As Boolean)
-        Dim flag1 As Boolean = True
+        Dim flagFirstZero As Boolean = True
 
         Chart2.Series("Series1").Points.Clear()                         'Point data
         Chart2.Series("Series2").Points.Clear()                         'Line data
@@ -224,8 +224,8 @@ Public Class Form1
             ' and the message shows once per call.
             If AVAR(n) = 0 And n > 0 Then
                 AVAR(n) = AVAR(n - 1)
-                If flag1 = True Then MsgBox("NOTE: zero found, so previous nonzero substituted")
-                flag1 = False
+                If flagFirstZero = True Then MsgBox("NOTE: zero found, so previous nonzero substituted")
+                flagFirstZero = False
             End If
             ' X is the interval length in samples, so it starts at 1, not 0.
             If FlagPlotVar Then Chart2.Series("Series1").Points.AddXY(n + 1, AVAR(n))
