@@ -1,9 +1,9 @@
 Public Class Form1
     ''' <summary>
     ''' Reply buffer plus the count of bytes actually received. ReDim buf(n) gives n + 1 elements,
-    ''' so Matrix(100) holds 101 bytes.
+    ''' so ReplyBuffer(100) holds 101 bytes.
     ''' </summary>
-    Structure Matrix
+    Structure ReplyBuffer
         Friend buf() As Byte
         Friend len As Byte
         Public Sub New(ByVal n As Byte)
@@ -144,27 +144,26 @@ Public Class Form1
         ' Send the command specified by cmdSend to the FE5650A and write the reply to the
         ' Recieved Data Textbox
         ' Perform command write/read
-        Dim curMtx As New Matrix(100)
-        curMtx = FnComm(cmdSend)
+        Dim reply As ReplyBuffer = FnComm(cmdSend)
         ' Clear recieved data textbox if autoclear is enabled
         If CBxAutoClear.Checked Then TBx_RcvdData.Text = ""
         ' Write response as text to textbox
-        TBx_RcvdData.Text &= System.Text.Encoding.ASCII.GetString(curMtx.buf, 0, curMtx.len)
+        TBx_RcvdData.Text &= System.Text.Encoding.ASCII.GetString(reply.buf, 0, reply.len)
         TBx_RcvdData.Text &= vbCrLf
         ' Write response returned to textbox
-        For index As Integer = 0 To curMtx.len - 1
-            TBx_RcvdData.Text &= String.Format("{0:X2}", curMtx.buf(index)) & " "
+        For index As Integer = 0 To reply.len - 1
+            TBx_RcvdData.Text &= String.Format("{0:X2}", reply.buf(index)) & " "
         Next
         TBx_RcvdData.Text &= vbCrLf
     End Sub
 
-    Public Function FnComm(ByVal cmdSend As String) As Matrix
+    Public Function FnComm(ByVal cmdSend As String) As ReplyBuffer
         ' Send command to FE5650A, if serial port is open, and read response
-        Dim curMtx As New Matrix(100)
+        Dim reply As New ReplyBuffer(100)
 
         ' Send command and read bytes until the read times out
-        curMtx.len = 0
-        ' If the port is closed, Write throws before any read and an empty Matrix (len = 0) is
+        reply.len = 0
+        ' If the port is closed, Write throws before any read and an empty buffer (len = 0) is
         ' returned. A reply longer than buf ends the loop through the same Catch, truncated to the
         ' buffer size.
         Try
@@ -173,13 +172,13 @@ Public Class Form1
                 ' ReadByte blocks for up to ReadTimeout (500 ms), and the timeout exception is the
                 ' only way out of this loop. Every command therefore holds the UI thread for at
                 ' least 500 ms after the last reply byte.
-                curMtx.buf(curMtx.len) = SerialPort1.ReadByte
-                curMtx.len += 1
+                reply.buf(reply.len) = SerialPort1.ReadByte
+                reply.len += 1
             Loop
         Catch ex As Exception
             ' Executes on read timeout or when Serial Port is closed
         End Try
-        Return curMtx
+        Return reply
     End Function
 
     Public Function FnFout(ByVal FcodeDec As Decimal, ByVal Ref As Decimal) As Decimal
@@ -309,7 +308,7 @@ Public Class Form1
             FoutDec = Decimal.Parse(TBx_Fset.Text.Trim)
             RefDec = Decimal.Parse(TBx_R.Text.Trim)
             ' Extract frequency value from textbox and convert to UInt32
-            FcodeU32 = CType(Math.Round(FnFcode(CType(FoutDec, Decimal), CType(RefDec, Decimal)), 0, MidpointRounding.ToEven), UInt32)
+            FcodeU32 = CType(Math.Round(FnFcode(FoutDec, RefDec), 0, MidpointRounding.ToEven), UInt32)
             ' Convert Fcode to array of hex digits
             FcodeHexDigits = FnU32ToHexDig(FcodeU32)
             'Call sub to update frequency tuning word up/down controls
