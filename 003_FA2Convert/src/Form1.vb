@@ -1,6 +1,6 @@
 Public Class Form1
-    Friend listTimeFreqOrig As New MyList
-    Friend listTimeFreqMod As New MyList
+    Friend listTimeFreqOrig As New TimeFreqList
+    Friend listTimeFreqMod As New TimeFreqList
 
     ''' <summary>
     ''' Seconds per field, counted from the rightmost time field: seconds, minutes, hours, days. A
@@ -27,7 +27,7 @@ Public Class Form1
             If OFD.ShowDialog() = DialogResult.OK Then
 
                 If (listTimeFreqOrig Is Nothing) Then
-                    listTimeFreqOrig = New MyList 'Re-initialize list
+                    listTimeFreqOrig = New TimeFreqList 'Re-initialize list
                 Else
                     listTimeFreqOrig.Clear()
                 End If
@@ -97,7 +97,7 @@ Public Class Form1
     Private Sub BtnRun_Click(sender As Object, e As EventArgs) Handles BtnRun.Click
         Try
             If (listTimeFreqMod Is Nothing) Then
-                listTimeFreqMod = New MyList 'Re-initialize list
+                listTimeFreqMod = New TimeFreqList 'Re-initialize list
             Else
                 listTimeFreqMod.Clear()
             End If
@@ -143,7 +143,6 @@ Public Class Form1
             Dim FilePathS As String = ""
             Dim FileNameS As String = ""
             Dim FileExtS As String = ""
-            Dim FnameS As String = ""
             Dim FilPath As String = ""
             Dim TmpFilS As String = ""
 
@@ -255,7 +254,7 @@ Public Class Form1
     ''' Sample list with the averaging and conversion helpers. Each conversion clears and refills
     ''' the destination list.
     ''' </summary>
-    Friend Class MyList
+    Friend Class TimeFreqList
         Inherits List(Of TimeFreqClass)
 
         Friend Sub TimeIndexOffset(ByVal GateTime As Decimal)
@@ -294,7 +293,7 @@ Public Class Form1
             Next
             Return RtnVal
         End Function
-        Friend Sub ConvToFracFreq(ByVal FreqNominal As Decimal, ByVal ListDest As MyList)
+        Friend Sub ConvToFracFreq(ByVal FreqNominal As Decimal, ByVal ListDest As TimeFreqList)
 
             ' The nominal value is the divisor below, so it must be positive.
             If FreqNominal <= 0 Or Count < 1 Then Throw New Exception("Nominal frequency must be great than or equal to 0 and # samples > 0")
@@ -308,7 +307,7 @@ Public Class Form1
             Next
         End Sub
 
-        Friend Sub RawCopy(ByVal ListDest As MyList)
+        Friend Sub RawCopy(ByVal ListDest As TimeFreqList)
             If Count > 0 Then
                 ListDest.Clear()
                 For index As Integer = 0 To Count - 1
@@ -319,7 +318,7 @@ Public Class Form1
             End If
 
         End Sub
-        Friend Sub ConvToErrorFreq(ByVal FreqNominal As Decimal, ByVal ListDest As MyList)
+        Friend Sub ConvToErrorFreq(ByVal FreqNominal As Decimal, ByVal ListDest As TimeFreqList)
 
             If FreqNominal <= 0 Or Count < 1 Then Throw New Exception("Nominal frequency must be great than or equal to 0 and # samples > 0")
             Dim tmpDec As Decimal = 0D
